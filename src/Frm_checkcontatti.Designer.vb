@@ -1,0 +1,182 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class Frm_checkcontatti
+  Inherits System.Windows.Forms.Form
+
+  'Form esegue l'override del metodo Dispose per pulire l'elenco dei componenti.
+  <System.Diagnostics.DebuggerNonUserCode()> _
+  Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+    Try
+      If disposing AndAlso components IsNot Nothing Then
+        components.Dispose()
+      End If
+    Finally
+      MyBase.Dispose(disposing)
+    End Try
+  End Sub
+
+  'Richiesto da Progettazione Windows Form
+  Private components As System.ComponentModel.IContainer
+
+  'NOTA: la procedura che segue è richiesta da Progettazione Windows Form
+  'Può essere modificata in Progettazione Windows Form.  
+  'Non modificarla nell'editor del codice.
+  <System.Diagnostics.DebuggerStepThrough()> _
+  Private Sub InitializeComponent()
+    Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(Frm_checkcontatti))
+    Me.id1 = New System.Windows.Forms.TextBox()
+    Me.Label4 = New System.Windows.Forms.Label()
+    Me.id2 = New System.Windows.Forms.TextBox()
+    Me.Label1 = New System.Windows.Forms.Label()
+    Me.id3 = New System.Windows.Forms.TextBox()
+    Me.Label2 = New System.Windows.Forms.Label()
+    Me.id4 = New System.Windows.Forms.TextBox()
+    Me.Label3 = New System.Windows.Forms.Label()
+    Me.CmdSalva = New System.Windows.Forms.Button()
+    Me.id5 = New System.Windows.Forms.TextBox()
+    Me.Label5 = New System.Windows.Forms.Label()
+    Me.SuspendLayout()
+    '
+    'id1
+    '
+    Me.id1.Font = New System.Drawing.Font("Segoe UI", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+    Me.id1.Location = New System.Drawing.Point(102, 12)
+    Me.id1.Name = "id1"
+    Me.id1.Size = New System.Drawing.Size(260, 22)
+    Me.id1.TabIndex = 1
+    '
+    'Label4
+    '
+    Me.Label4.Font = New System.Drawing.Font("Segoe UI", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+    Me.Label4.Location = New System.Drawing.Point(8, 14)
+    Me.Label4.Name = "Label4"
+    Me.Label4.Size = New System.Drawing.Size(90, 20)
+    Me.Label4.TabIndex = 12
+    Me.Label4.Text = "Contact id"
+    Me.Label4.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+    '
+    'id2
+    '
+    Me.id2.Font = New System.Drawing.Font("Segoe UI", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+    Me.id2.Location = New System.Drawing.Point(102, 42)
+    Me.id2.Name = "id2"
+    Me.id2.Size = New System.Drawing.Size(260, 22)
+    Me.id2.TabIndex = 2
+    '
+    'Label1
+    '
+    Me.Label1.Font = New System.Drawing.Font("Segoe UI", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+    Me.Label1.Location = New System.Drawing.Point(8, 42)
+    Me.Label1.Name = "Label1"
+    Me.Label1.Size = New System.Drawing.Size(90, 20)
+    Me.Label1.TabIndex = 14
+    Me.Label1.Text = "Contact id"
+    Me.Label1.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+    '
+    'id3
+    '
+    Me.id3.Font = New System.Drawing.Font("Segoe UI", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+    Me.id3.Location = New System.Drawing.Point(102, 72)
+    Me.id3.Name = "id3"
+    Me.id3.Size = New System.Drawing.Size(260, 22)
+    Me.id3.TabIndex = 3
+    '
+    'Label2
+    '
+    Me.Label2.Font = New System.Drawing.Font("Segoe UI", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+    Me.Label2.Location = New System.Drawing.Point(8, 72)
+    Me.Label2.Name = "Label2"
+    Me.Label2.Size = New System.Drawing.Size(90, 20)
+    Me.Label2.TabIndex = 16
+    Me.Label2.Text = "Contact id"
+    Me.Label2.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+    '
+    'id4
+    '
+    Me.id4.Font = New System.Drawing.Font("Segoe UI", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+    Me.id4.Location = New System.Drawing.Point(102, 102)
+    Me.id4.Name = "id4"
+    Me.id4.Size = New System.Drawing.Size(260, 22)
+    Me.id4.TabIndex = 4
+    '
+    'Label3
+    '
+    Me.Label3.Font = New System.Drawing.Font("Segoe UI", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+    Me.Label3.Location = New System.Drawing.Point(8, 102)
+    Me.Label3.Name = "Label3"
+    Me.Label3.Size = New System.Drawing.Size(90, 20)
+    Me.Label3.TabIndex = 18
+    Me.Label3.Text = "Contact id"
+    Me.Label3.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+    '
+    'CmdSalva
+    '
+    Me.CmdSalva.BackColor = System.Drawing.Color.WhiteSmoke
+    Me.CmdSalva.FlatAppearance.BorderColor = System.Drawing.Color.Gray
+    Me.CmdSalva.FlatAppearance.MouseDownBackColor = System.Drawing.Color.FromArgb(CType(CType(225, Byte), Integer), CType(CType(225, Byte), Integer), CType(CType(225, Byte), Integer))
+    Me.CmdSalva.FlatAppearance.MouseOverBackColor = System.Drawing.Color.FromArgb(CType(CType(235, Byte), Integer), CType(CType(235, Byte), Integer), CType(CType(235, Byte), Integer))
+    Me.CmdSalva.FlatStyle = System.Windows.Forms.FlatStyle.Flat
+    Me.CmdSalva.Font = New System.Drawing.Font("Segoe UI", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+    Me.CmdSalva.Location = New System.Drawing.Point(258, 168)
+    Me.CmdSalva.Name = "CmdSalva"
+    Me.CmdSalva.Size = New System.Drawing.Size(104, 24)
+    Me.CmdSalva.TabIndex = 6
+    Me.CmdSalva.Text = "Check"
+    Me.CmdSalva.UseVisualStyleBackColor = False
+    '
+    'id5
+    '
+    Me.id5.Font = New System.Drawing.Font("Segoe UI", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+    Me.id5.Location = New System.Drawing.Point(102, 132)
+    Me.id5.Name = "id5"
+    Me.id5.Size = New System.Drawing.Size(260, 22)
+    Me.id5.TabIndex = 5
+    '
+    'Label5
+    '
+    Me.Label5.Font = New System.Drawing.Font("Segoe UI", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+    Me.Label5.Location = New System.Drawing.Point(8, 132)
+    Me.Label5.Name = "Label5"
+    Me.Label5.Size = New System.Drawing.Size(90, 20)
+    Me.Label5.TabIndex = 46
+    Me.Label5.Text = "Contact id"
+    Me.Label5.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+    '
+    'Frm_checkcontatti
+    '
+    Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
+    Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+    Me.ClientSize = New System.Drawing.Size(374, 204)
+    Me.Controls.Add(Me.id5)
+    Me.Controls.Add(Me.Label5)
+    Me.Controls.Add(Me.CmdSalva)
+    Me.Controls.Add(Me.id4)
+    Me.Controls.Add(Me.Label3)
+    Me.Controls.Add(Me.id3)
+    Me.Controls.Add(Me.Label2)
+    Me.Controls.Add(Me.id2)
+    Me.Controls.Add(Me.Label1)
+    Me.Controls.Add(Me.id1)
+    Me.Controls.Add(Me.Label4)
+    Me.Font = New System.Drawing.Font("Segoe UI", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+    Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedSingle
+    Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
+    Me.MaximizeBox = False
+    Me.Name = "Frm_checkcontatti"
+    Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
+    Me.Text = " Epp Client - Check Contatti"
+    Me.ResumeLayout(False)
+    Me.PerformLayout()
+
+  End Sub
+  Friend WithEvents id1 As TextBox
+  Friend WithEvents Label4 As Label
+  Friend WithEvents id2 As TextBox
+  Friend WithEvents Label1 As Label
+  Friend WithEvents id3 As TextBox
+  Friend WithEvents Label2 As Label
+  Friend WithEvents id4 As TextBox
+  Friend WithEvents Label3 As Label
+  Friend WithEvents CmdSalva As Button
+  Friend WithEvents id5 As TextBox
+  Friend WithEvents Label5 As Label
+End Class
