@@ -71,7 +71,7 @@ Public Class Frm_messaggi
             ' itself after Maxrecord rows or at the end.
             Do While Not rs.EOF And i < Maxrecord
                 i = i + 1
-                Li = New ListViewItem(rs.Fields("id").Value, 0)
+                Li = New ListViewItem(CStr(rs.Fields("id").Value), 0)
                 Li.Tag = rs.Fields("keyMessaggio").Value
                 Li.SubItems.Add(CDate(rs.Fields("data").Value).ToString("dd/MM/yyyy"))
                 Li.SubItems.Add(rs.Fields("msg").Value)

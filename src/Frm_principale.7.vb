@@ -28,7 +28,7 @@ Partial Public Class Frm_principale
 
 
         Dim database As String = "database.mdb"
-        Dim userAppPath = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData), "Example Software", "Epp Client 4.0", "Database")
+        Dim userAppPath = Path.GetDirectoryName(GetDatabasePath())
         Dim userDbPath = Path.Combine(userAppPath, database)
         Dim installDbPath = Path.Combine(System.AppDomain.CurrentDomain.BaseDirectory, "database", database)
 
