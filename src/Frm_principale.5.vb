@@ -164,9 +164,9 @@ Partial Public Class Frm_principale
 				MsgBox("Comando falito.", MsgBoxStyle.Information, str_titolo_app)
 			End If
 		End If
-		' Reached in every path, including verify-only mode and failure, so the status form always
-		' closes.
-		Frm_setstato.Close()
+		' Reached in every path, including verify-only mode and failure, so the status window that
+		' the user filled always closes.
+		Application.OpenForms.OfType(Of Frm_setstato)().FirstOrDefault()?.Close()
 	End Sub
 	Private Sub CmdDomQuerytransfer_Click(sender As Object, e As EventArgs) Handles CmdDomQuerytransfer.Click
 		Dim domaine As String = InputBox("Inserire il dominio", "Epp Client - Gestione trasferimenti")
