@@ -4,7 +4,7 @@
 cd "$(dirname "$0")/.."
 export EPP_PORT=7710 MONO_IOMAP=all XDG_DATA_HOME="$(mktemp -d)"
 dotnet build -v q -nologo tests/eppclient4.Tests/eppclient4.Tests.vbproj || exit 1
-stubs/eppserver/start.sh $EPP_PORT REG-A:passwordA REG-B:passwordB REG-C:passwordC >/dev/null 2>&1 & SERVER=$!
+stubs/eppserver/start.sh $EPP_PORT REG-A:passwordA REG-B:passwordB REG-C:passwordC REG-D:passwordD >/dev/null 2>&1 & SERVER=$!
 for i in $(seq 90); do curl -sk "https://localhost:$EPP_PORT/" -d x >/dev/null && break; sleep 1; done
 xvfb-run -a -s "-screen 0 1280x1024x24" mono "$HOME/.nuget/packages/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe" \
   tests/eppclient4.Tests/bin/Debug/net48/eppclient4.Tests.dll -noshadow -parallel none > "$XDG_DATA_HOME/xunit.txt" 2>&1

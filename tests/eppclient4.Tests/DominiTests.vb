@@ -16,12 +16,9 @@ Public Class DominiTests
     End Function
 
     Private Shared Sub ImpostaNs(ParamArray ns As String())
-        Dim cn As New ADODB.Connection With {.ConnectionString = eppclient4.Str_ConnectionString}
-        cn.Open()
         For i = 0 To 5
-            cn.Execute("UPDATE T_setting SET ns" & (i + 1) & " = '" & If(i < ns.Length, ns(i), "") & "';")
+            Sql("UPDATE T_setting SET ns" & (i + 1) & " = '" & If(i < ns.Length, ns(i), "") & "';")
         Next
-        cn.Close()
     End Sub
 
     <Fact>

@@ -52,10 +52,7 @@ Public Class SessioneTests
                    Clic(p, "BtnModifica_Click")
                    Assert.Contains("Password modificata con successo.", Messaggi)
                    Assert.Contains("<result code=""1000"">", f.TextBox1.Text)
-                   Dim cn As New ADODB.Connection With {.ConnectionString = eppclient4.Str_ConnectionString}
-                   cn.Open()
-                   Dim salvata = cn.Execute("SELECT * FROM T_setting;").Fields("password").Value
-                   cn.Close()
+                   Dim salvata = Sql("SELECT password AS risultato FROM T_setting;")
                    Assert.Equal("nuovaC", New eppclient4.EnDeCrypt(eppclient4.str_chiave).DecryptData(salvata))
                    Clic(f, "CmdLogout_Click")
                    f.Password.Text = "passwordC"

@@ -82,10 +82,10 @@ Public Module Ui
     End Function
 
     ''' <summary>Runs a handler of a window, as its button or event does.</summary>
-    Public Sub Clic(f As Form, gestore As String)
+    Public Sub Clic(f As Form, gestore As String, Optional e As EventArgs = Nothing)
         Dim m = f.GetType().GetMethod(gestore, BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance)
         Try
-            m.Invoke(f, {f, EventArgs.Empty})
+            m.Invoke(f, {f, If(e, EventArgs.Empty)})
         Catch ex As TargetInvocationException
             ExceptionDispatchInfo.Capture(ex.InnerException).Throw()
         End Try
@@ -103,6 +103,15 @@ Public Module Ui
         Clic(f, "CmdLogin_Click")
         Assert.Contains("<result code=""1000"">", f.TextBox1.Text)
         Return f
+    End Function
+
+    ''' <summary>Runs a query on the program's database and gives the first field of the first row.</summary>
+    Public Function Sql(testo As String) As Object
+        Dim cn As New ADODB.Connection With {.ConnectionString = eppclient4.Str_ConnectionString}
+        cn.Open()
+        Dim rs = cn.Execute(testo)
+        Sql = If(rs Is Nothing OrElse rs.EOF, Nothing, rs.Fields("risultato").Value)
+        cn.Close()
     End Function
 
     Public Function Nuovo(prefisso As String) As String
