@@ -468,15 +468,16 @@ Partial Public Class Frm_principale
     End Sub
 
     ''' <summary>
-    ''' id1 and id2 are not reset here.
+    ''' Ends the guided procedure by clearing the fields it sets and reads. id1 and id2 are not
+    ''' reset here.
     ''' </summary>
     Public Sub esciprocedura()
-        bool_procedura = False
-        str_nomedominio = ""
+        procedura = False
+        nomedominio = ""
         ' Nothing stores 0 in an Integer.
-        int_intestatoa = Nothing
-        bool_contact1 = False
-        bool_contact2 = False
+        intestatoa = Nothing
+        contact1 = False
+        contact2 = False
         str_id1 = ""
         str_id2 = ""
 

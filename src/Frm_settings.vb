@@ -205,8 +205,8 @@ Public Class Frm_settings
                 Codice = "4" & "-" & CDate("1970-01-01").ToString("yyyy-MM-dd") & "-" & CDate("1970-01-01").ToString("yyyy-MM-dd") & "-" & 0
                 rs.Fields.Item("codice").Value = DC.EncryptData(Codice)
                 form_principale.Attivo.Text = "4"
-                form_principale.Databbonamento.Text = DateTime.ParseExact("1970-01-01", "yyyy-MM-dd", Globalization.CultureInfo.InvariantCulture)
-                form_principale.Dataverifica.Text = DateTime.ParseExact("1970-01-01", "yyyy-MM-dd", Globalization.CultureInfo.InvariantCulture)
+                form_principale.Databbonamento.Text = DateTime.ParseExact("1970-01-01", "yyyy-MM-dd", Globalization.CultureInfo.InvariantCulture).ToString("yyyy-MM-dd")
+                form_principale.Dataverifica.Text = DateTime.ParseExact("1970-01-01", "yyyy-MM-dd", Globalization.CultureInfo.InvariantCulture).ToString("yyyy-MM-dd")
                 form_principale.Tentativi.Text = 0
 
             End If

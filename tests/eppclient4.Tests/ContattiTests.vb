@@ -2,7 +2,10 @@ Public Class ContattiTests
     ''' <summary>Fills the new-contact window as a user would and saves it.</summary>
     Public Shared Sub CreaContatto(f As eppclient4.Frm_principale, id As String, Optional entita As Integer = 0, Optional schoolcode As String = "")
         Clic(f, "CmdConNuovo_Click")
-        Dim c = Aperta(Of eppclient4.Frm_creacontatto)()
+        Compila(Aperta(Of eppclient4.Frm_creacontatto)(), id, entita, schoolcode)
+    End Sub
+
+    Public Shared Sub Compila(c As eppclient4.Frm_creacontatto, id As String, entita As Integer, Optional schoolcode As String = "")
         c.Contact_id.Text = id
         c.Contact_name.Text = "Mario Rossi"
         c.Contact_org.Text = "Rossi Srl"

@@ -33,6 +33,10 @@ Public Module Ui
         t.IsBackground = True
         t.Start()
         pronto.WaitOne()
+        AddHandler AppDomain.CurrentDomain.DomainUnload, Sub()
+                                                             contesto.BeginInvoke(New Action(AddressOf Application.ExitThread))
+                                                             t.Join(10000)
+                                                         End Sub
     End Sub
 
     Public Sub Esegui(passi As Action)
