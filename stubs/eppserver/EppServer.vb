@@ -173,16 +173,22 @@ Module EppServer
         Return Risultato(2000)
     End Function
 
+    ''' <summary>The chkData of a check: avail 0 for each name that exists, 1 for the others.</summary>
+    Function Disponibilita(nodo As XmlNode, oggetto As String, elemento As String, esiste As Func(Of String, Boolean)) As String
+        Dim cd = ""
+        For Each n As XmlNode In nodo.SelectNodes(oggetto & ":" & elemento, ns)
+            Dim valore = n.InnerText.Trim()
+            cd &= "<" & oggetto & ":cd><" & oggetto & ":" & elemento & " avail=""" & If(esiste(valore), "0", "1") & """>" & X(valore) & "</" & oggetto & ":" & elemento & "></" & oggetto & ":cd>"
+        Next
+        Return Risultato(1000, resData:="<" & oggetto & ":chkData>" & cd & "</" & oggetto & ":chkData>")
+    End Function
+
     Function ComandoContatto(azione As String, nodo As XmlNode, ext As XmlNode, utente As String) As String
         Dim id = T(nodo, "contact:id")
         Dim k As Contatto = If(id IsNot Nothing AndAlso contatti.ContainsKey(id), contatti(id), Nothing)
         Select Case azione
             Case "check"
-                Dim cd = ""
-                For Each n As XmlNode In nodo.SelectNodes("contact:id", ns)
-                    cd &= "<contact:cd><contact:id avail=""" & If(contatti.ContainsKey(n.InnerText.Trim()), "0", "1") & """>" & X(n.InnerText.Trim()) & "</contact:id></contact:cd>"
-                Next
-                Return Risultato(1000, resData:="<contact:chkData>" & cd & "</contact:chkData>")
+                Return Disponibilita(nodo, "contact", "id", AddressOf contatti.ContainsKey)
             Case "create"
                 If k IsNot Nothing Then Return Risultato(2302)
                 k = New Contatto With {.Id = id, .ClID = utente, .CrDate = Now}
@@ -246,11 +252,7 @@ Module EppServer
         Dim d As Dominio = If(nome IsNot Nothing AndAlso domini.ContainsKey(nome), domini(nome), Nothing)
         Select Case azione
             Case "check"
-                Dim cd = ""
-                For Each n As XmlNode In nodo.SelectNodes("domain:name", ns)
-                    cd &= "<domain:cd><domain:name avail=""" & If(domini.ContainsKey(n.InnerText.Trim()), "0", "1") & """>" & X(n.InnerText.Trim()) & "</domain:name></domain:cd>"
-                Next
-                Return Risultato(1000, resData:="<domain:chkData>" & cd & "</domain:chkData>")
+                Return Disponibilita(nodo, "domain", "name", AddressOf domini.ContainsKey)
             Case "create"
                 If d IsNot Nothing Then Return Risultato(2302)
                 Dim registrant = T(nodo, "domain:registrant")

@@ -18,7 +18,6 @@ Public Class MessaggiTests
         Esegui(Sub()
                    Dim f = Principale()
                    Dim primo = MessaggioInCoda(f)
-                   Accedi("REG-D")
                    Dim secondo = MessaggioInCoda(f)
                    Clic(f, "CmdMesMessaggi_Click")
                    Aperta(Of eppclient4.Frm_messaggi)().Close()

@@ -17,6 +17,7 @@ Public Module Ui
     Public SettingsAllAvvio As Boolean
     Public ComandiAttiviAllAvvio As Boolean
     Private contesto As Control
+    Private avviata As Boolean
 
     Private Sub Avvia()
         Dim pronto As New ManualResetEvent(False)
@@ -69,13 +70,16 @@ Public Module Ui
         Next
     End Sub
 
-    ''' <summary>The main window, the program's default instance, shown as the program starts it.</summary>
+    ''' <summary>The main window, the program's default instance, shown as the program starts it; the first start is recorded.</summary>
     Public Function Principale() As eppclient4.Frm_principale
         Dim f = eppclient4.My.MyProject.Forms.Frm_principale
         If Not f.Visible Then
             f.Show()
-            SettingsAllAvvio = Application.OpenForms.OfType(Of eppclient4.Frm_settings)().Any()
-            ComandiAttiviAllAvvio = f.CmdHello.Enabled OrElse f.CmdLogin.Enabled
+            If Not avviata Then
+                avviata = True
+                SettingsAllAvvio = Application.OpenForms.OfType(Of eppclient4.Frm_settings)().Any()
+                ComandiAttiviAllAvvio = f.CmdHello.Enabled OrElse f.CmdLogin.Enabled
+            End If
             Aperta(Of eppclient4.Frm_settings)()?.Close()
         End If
         Return f
@@ -109,8 +113,9 @@ Public Module Ui
         Return f
     End Function
 
-    ''' <summary>Runs a query on the program's database and gives the first field of the first row.</summary>
+    ''' <summary>Runs a query on the program's database, once the program has started and made it, and gives the first field of the first row.</summary>
     Public Function Sql(testo As String) As Object
+        Principale()
         Dim cn As New ADODB.Connection With {.ConnectionString = eppclient4.Str_ConnectionString}
         cn.Open()
         Dim rs = cn.Execute(testo)
