@@ -41,7 +41,7 @@ Public Class Frm_dettmessaggi
         CmdModTxt.Font = New System.Drawing.Font(CmdModTxt.Font.OriginalFontName, CmdModTxt.Font.Size, System.Drawing.FontStyle.Bold)
         CmdModXML.Font = New System.Drawing.Font(CmdModXML.Font.OriginalFontName, CmdModXML.Font.Size, System.Drawing.FontStyle.Regular)
 
-        TextBox2.Visible = True
+        TextBox2.Visible = False
         WebView22.Visible = True
 
     End Sub

@@ -133,7 +133,7 @@ Partial Public Class Frm_principale
 </contact:create>
 </create>
 <extension>
-<extcon:create xmlns:extcon=""http://www.nic.it/ITNIC-EPP/extcon-1.0"" xsi:schemaLocation=""http://www.nic.it/NIC-EPP/extcon-1.0 extcon-1.0.xsd"">
+<extcon:create xmlns:extcon=""http://www.nic.it/ITNIC-EPP/extcon-1.0"" xsi:schemaLocation=""http://www.nic.it/ITNIC-EPP/extcon-1.0 extcon-1.0.xsd"">
 <extcon:consentForPublishing>[PUBBLISH]</extcon:consentForPublishing>
 </extcon:create>
 </extension>

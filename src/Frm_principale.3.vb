@@ -23,7 +23,7 @@ Partial Public Class Frm_principale
 
         Dim rs_reg As New ADODB.Recordset
         rs_reg.ActiveConnection = cn
-        rs_reg.Source = cn.Execute(sql)
+        rs_reg.Source = sql
         rs_reg.CursorType = CursorTypeEnum.adOpenStatic
         rs_reg.CursorLocation = CursorLocationEnum.adUseServer
         rs_reg.LockType = LockTypeEnum.adLockOptimistic

@@ -166,7 +166,7 @@ Partial Public Class Frm_principale
                 intAscii = Asc(Mid(Authinfo, intCount, 1))
                 stoString = stoString & tempstring
             Next
-            strdomain = Replace(strdomain, "</domain:info>", "<domain:authInfo><domain:pw>" & stoString & "</domain:pw></domain:authInfo></domain:info>")
+            strdomain = Replace(strdomain, "</domain:info>", "<domain:authInfo><domain:pw>" & Ecomm(stoString) & "</domain:pw></domain:authInfo></domain:info>")
         End If
 
         TextBox1.Text = strdomain

@@ -200,10 +200,10 @@ Partial Public Class Frm_principale
 		If action = "approve" Then xmlapp = Replace(xmlapp, "request", "approve")
 		If action = "reject" Then xmlapp = Replace(xmlapp, "request", "reject")
 		If action = "query" Then xmlapp = Replace(xmlapp, "request", "query")
-		' The argument's authinfo fills [AUTHCODE] first, with only "&" escaped. The transfer
+		' The argument's authinfo fills [AUTHCODE] first, escaped for XML. The transfer
 		' form's Authinfo is used only when the argument is empty, because by then the placeholder
 		' is already gone.
-		If strauthinfo <> "" Then xmlapp = Replace(xmlapp, "[AUTHCODE]", Replace(strauthinfo, "&", "&amp;"))
+		If strauthinfo <> "" Then xmlapp = Replace(xmlapp, "[AUTHCODE]", Ecomm(strauthinfo))
 		xmlapp = Replace(xmlapp, "[DOMAIN]", Domain)
 		If fform IsNot Nothing Then
 			xmlapp = Replace(xmlapp, "[AUTHCODE]", Ecomm(fform.Authinfo.Text))
@@ -336,6 +336,7 @@ Partial Public Class Frm_principale
 						MsgBox("Impossibile effettuare l'inoltro dei messaggi." & vbCrLf & "Verificare i parametri impostati nell'area settings.", MsgBoxStyle.Information, str_titolo_app)
 						rs = Nothing
 						cmd = Nothing
+						connection.Close()
 						connection = Nothing
 						' A failed forward leaves before the ack, so the message stays queued at
 						' the registry and comes back on the next poll. The id lookup above then
@@ -362,6 +363,7 @@ Partial Public Class Frm_principale
 				MsgBox("Impossibile leggere i dati.", MsgBoxStyle.Information, str_titolo_app)
 				rs = Nothing
 				cmd = Nothing
+				connection.Close()
 				connection = Nothing
 				Exit Sub
 			End Try
@@ -369,6 +371,7 @@ Partial Public Class Frm_principale
 			' This text in the response means the EPP session has no login.
 			If InStr(TextBox2.Text, "First request on a new session was not Login") > 0 Then
 				MsgBox("Sessione inattiva o scaduta, effettuare il login.", MsgBoxStyle.Information, str_titolo_app)
+				connection.Close()
 				Exit Sub
 			End If
 			' While the timer is polling automatically, the empty-queue confirmation is not shown.
@@ -376,6 +379,7 @@ Partial Public Class Frm_principale
 				MsgBox("Controllo ultimato con successo.", MsgBoxStyle.Information, str_titolo_app)
 			End If
 		End If
+		connection.Close()
 	End Sub
 	Private Sub CmdMesMessaggi_Click(sender As Object, e As EventArgs) Handles CmdMesMessaggi.Click
 		CmdMesMessaggi.Text = "messaggi"

@@ -84,7 +84,7 @@ Partial Public Class Frm_principale
 			Dim sql As String = 	"SELECT * FROM T_setting;"
 			Dim rs As New ADODB.Recordset
 			rs.ActiveConnection = cn
-			rs.Source = cn.Execute(sql)
+			rs.Source = sql
 		    rs.CursorType =ADODB.CursorTypeEnum.adOpenStatic
 			rs.CursorLocation = ADODB.CursorLocationEnum.adUseServer
 			rs.LockType = ADODB.LockTypeEnum.adLockOptimistic

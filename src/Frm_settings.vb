@@ -44,7 +44,7 @@ Public Class Frm_settings
         Ns5.Text = rs.Fields.Item("ns5").Value & ""
         Ns6.Text = rs.Fields.Item("ns6").Value & ""
         ' An empty language falls back to "IT".
-        If rs.Fields.Item("lingua").Value <> "" Then
+        If rs.Fields.Item("lingua").Value & "" <> "" Then
             Lingua.Text = rs.Fields.Item("lingua").Value & ""
         Else
             Lingua.Text = "IT"
@@ -91,7 +91,7 @@ Public Class Frm_settings
         Try
             Not_password.Text = DC.DecryptData(rs.Fields.Item("not_password").Value)
         Catch
-            Not_password.Text = rs.Fields.Item("not_password").Value
+            Not_password.Text = rs.Fields.Item("not_password").Value & ""
         End Try
         Not_porta.Text = rs.Fields.Item("not_porta").Value & ""
         ' The stored index must be 0, 1 or 2, one of the three items added at load.

@@ -163,7 +163,7 @@ Namespace Global.ADODB
                 Righe = origine.Righe
                 tabella = origine.tabella
             Else
-                Dim cmd As Command = Source
+                Dim cmd As Command = If(TypeOf Source Is String, New Command With {.ActiveConnection = ActiveConnection, .CommandText = Source}, Source)
                 tabella = Regex.Match(cmd.CommandText, "FROM\s+(\w+)", RegexOptions.IgnoreCase).Groups(1).Value
                 Using sql = cmd.Comando(Regex.Replace(cmd.CommandText, "^\s*SELECT\s", "SELECT rowid AS rowid_, ", RegexOptions.IgnoreCase)), lettore = sql.ExecuteReader()
                     For i = 0 To lettore.FieldCount - 1

@@ -48,6 +48,8 @@ Public Class DominiTests
                    i.Authinfo.Text = "auth-" & nome
                    Clic(i, "CmdSalva_Click")
                    Assert.Contains("<domain:pw>auth-" & nome & "</domain:pw>", f.TextBox1.Text)
+                   f.Infodomain(nome, "a&b<c", f, EventArgs.Empty)
+                   Assert.Contains("<result code=""2202"">", f.TextBox1.Text)
                End Sub)
     End Sub
 

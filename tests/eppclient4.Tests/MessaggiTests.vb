@@ -13,6 +13,11 @@ Public Class MessaggiTests
         Return Sql("SELECT count(*) AS risultato FROM T_messaggi WHERE msg LIKE '%" & nome & "';")
     End Function
 
+    ''' <summary>The files of this process open on the program's database.</summary>
+    Private Shared Function DatabaseAperto() As Integer
+        Return IO.Directory.GetFiles("/proc/self/fd").Count(Function(d) If(Mono.Unix.UnixPath.TryReadLink(d), "").EndsWith("database.mdb"))
+    End Function
+
     <Fact>
     Sub Poll_salva_conta_e_conferma_ogni_messaggio_in_coda()
         Esegui(Sub()
@@ -30,6 +35,7 @@ Public Class MessaggiTests
                    Clic(f, "CmdMesPollreq_Click")
                    Assert.Contains("<result code=""1300"">", f.TextBox2.Text)
                    Assert.Equal({"Controllo ultimato con successo."}, Messaggi)
+                   Assert.Equal(0, DatabaseAperto())
                    f.start_timer()
                    Assert.True(f.Timer1.Enabled)
                    Assert.Equal(60000, f.Timer1.Interval)

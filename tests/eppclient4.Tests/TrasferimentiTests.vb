@@ -32,6 +32,8 @@ Public Class TrasferimentiTests
                    Assert.Equal(prima, f.TextBox1.Text)
                    Chiedi(f, "CmdDomQuerytransfer_Click", nome, "auth-" & nome)
                    Assert.Contains("<domain:trStatus>pending</domain:trStatus>", f.TextBox1.Text)
+                   Chiedi(f, "CmdDomQuerytransfer_Click", nome, "a<b")
+                   Assert.Contains("<domain:trStatus>pending</domain:trStatus>", f.TextBox1.Text)
                    Accedi("REG-A")
                    Chiedi(f, "CmdDomOktransfer_Click", nome, "auth-" & nome)
                    Assert.Contains("<domain:trStatus>clientApproved</domain:trStatus>", f.TextBox1.Text)
