@@ -90,8 +90,7 @@ Public Class Frm_creacontatto
                 Contact_cf.Enabled = False
                 ComboEntity.Enabled = False
             Catch aa As Exception
-                ' 0 + 64 is an OK-only box with the information icon.
-                MsgBox("Impossibile leggere la risposta XML", 0 + 64, generale.str_titolo_app)
+                MsgBox("Impossibile leggere la risposta XML", vbOKOnly + vbInformation, generale.str_titolo_app)
             End Try
         End If
     End Sub

@@ -95,20 +95,8 @@ Partial Public Class Frm_principale
                 logout = True
             End If
 
-            Dim str As Object = response
-            Dim t_char As String = ""
-            Dim s_ascii As String = ""
-            Dim s_tutto As String = ""
-
             Dim response2 As String = ""
             Dim carattere As String = ""
-
-            For i = 1 To Len(str)
-                t_char = Mid(str, i, 1)
-                s_ascii = Asc(t_char)
-                s_tutto = s_tutto & t_char & "-" & s_ascii & vbCrLf
-            Next
-
 
             response2 = response
             Dim stringa_risposta As String = ""

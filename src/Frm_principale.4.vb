@@ -155,18 +155,9 @@ Partial Public Class Frm_principale
         strdomain = Replace(strdomain, "[DOMAIN]", Domain)
         strdomain = Replace(strdomain, "[CLIENTTRID]", StrRnd)
 
-        ' An empty Authinfo sends the query without an authInfo element. The loop copies Authinfo
-        ' character by character, so stoString ends equal to it.
+        ' An empty Authinfo sends the query without an authInfo element.
         If Authinfo <> "" Then
-            Dim tempstring As String = ""
-            Dim stoString As String = ""
-            Dim intAscii As Integer
-            For intCount As Integer = 1 To Len(Authinfo)
-                tempstring = Mid(Authinfo, intCount, 1)
-                intAscii = Asc(Mid(Authinfo, intCount, 1))
-                stoString = stoString & tempstring
-            Next
-            strdomain = Replace(strdomain, "</domain:info>", "<domain:authInfo><domain:pw>" & Ecomm(stoString) & "</domain:pw></domain:authInfo></domain:info>")
+            strdomain = Replace(strdomain, "</domain:info>", "<domain:authInfo><domain:pw>" & Ecomm(Authinfo) & "</domain:pw></domain:authInfo></domain:info>")
         End If
 
         TextBox1.Text = strdomain

@@ -290,7 +290,7 @@ Partial Public Class Frm_principale
 				rs.Fields("msg").Value = msg_messaggio
 				' Only the clock time of qDate is stored; its UTC offset is dropped. For example,
 				' 10:00+02:00 is saved as 10:00.
-				rs.Fields("Data").Value = CType(dataq.DateTime, DateTime)
+				rs.Fields("Data").Value = dataq.DateTime
 				rs.Fields("xml").Value = TextBox2.Text
 				rs.Update()
 				rs.Close()

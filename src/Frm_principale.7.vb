@@ -91,8 +91,6 @@ Partial Public Class Frm_principale
 			rs.Open()
 
             Dim objCrypt As New EnDeCrypt(str_chiave)
-            Dim plain As String = "password"
-            objCrypt.EncryptData(plain)
 
             ' Appending "" turns a DBNull field into an empty string.
             Registrar.Text = rs.Fields("registrar").Value & ""
