@@ -53,7 +53,7 @@ Partial Public Class Frm_principale
     Private Sub CmdHello_Click(sender As Object, e As EventArgs) Handles CmdHello.Click
         Dim res As String
         ' Hello has no placeholders, so the template is used as it is.
-        res = getxml("hello")
+        res = GetXML("hello")
         TextBox1.Text = res
         ' Sent at once only when review is turned off.
         If VerificaXML.Checked = False Then CmdSendEPP_Click(sender, e)
@@ -64,13 +64,13 @@ Partial Public Class Frm_principale
         res = GetXML("login")
         ' Only the exact text "<lang>it</lang>" is swapped, lowercased; a template written any
         ' other way keeps its own language.
-        res = Microsoft.VisualBasic.Replace(res, "<lang>it</lang>", "<lang>" & LCase(Lang.Text) & "</lang>")
+        res = Replace(res, "<lang>it</lang>", "<lang>" & LCase(Lang.Text) & "</lang>")
         ' Both credentials go through Ecomm before being placed in the request.
-        res = Microsoft.VisualBasic.Replace(res, "[EPPUSERNAME]", Ecomm(Registrar.Text))
-        res = Microsoft.VisualBasic.Replace(res, "[EPPPASSWORD]", Ecomm(Password.Text))
+        res = Replace(res, "[EPPUSERNAME]", Ecomm(Registrar.Text))
+        res = Replace(res, "[EPPPASSWORD]", Ecomm(Password.Text))
         ' A new StrRnd value is made on every call, so each login carries its own client
         ' transaction id.
-        res = Microsoft.VisualBasic.Replace(res, "[CLIENTTRID]", StrRnd())
+        res = Replace(res, "[CLIENTTRID]", StrRnd())
         TextBox1.Text = res
         ' With VerificaXML checked, the request stays in TextBox1 for review and goes out only
         ' when sent by hand.
@@ -95,7 +95,7 @@ Partial Public Class Frm_principale
         Dim res As String
         res = GetXML("logout")
         ' Logout needs only a fresh transaction id; no credentials or language are substituted.
-        res = Microsoft.VisualBasic.Replace(res, "[CLIENTTRID]", StrRnd())
+        res = Replace(res, "[CLIENTTRID]", StrRnd())
         TextBox1.Text = res
         ' As with login, a checked VerificaXML leaves the request in TextBox1 unsent.
         If VerificaXML.Checked = False Then CmdSendEPP_Click(sender, e)

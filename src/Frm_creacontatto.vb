@@ -30,39 +30,39 @@ Public Class Frm_creacontatto
             Command4.Visible = False
             Label11.ForeColor = Color.Gray
             Text = "Epp Client - Modifica contatto"
-            Dim elenco As New XmlDocument
+            Dim xmlDoc As New XmlDocument
             Try
-                elenco.LoadXml(txt)
-                Dim nsmgr1 As New XmlNamespaceManager(elenco.NameTable)
-                nsmgr1.AddNamespace("epp", "urn:ietf:params:xml:ns:epp-1.0")
-                nsmgr1.AddNamespace("contact", "urn:ietf:params:xml:ns:contact-1.0")
-                nsmgr1.AddNamespace("extcon", "http://www.nic.it/ITNIC-EPP/extcon-1.0")
-                Contact_id.Text = elenco.SelectSingleNode("//contact:infData/contact:id", nsmgr1).InnerText
-                Contact_name.Text = elenco.SelectSingleNode("//contact:infData/contact:postalInfo/contact:name", nsmgr1).InnerText
+                xmlDoc.LoadXml(txt)
+                Dim nsmgr As New XmlNamespaceManager(xmlDoc.NameTable)
+                nsmgr.AddNamespace("epp", "urn:ietf:params:xml:ns:epp-1.0")
+                nsmgr.AddNamespace("contact", "urn:ietf:params:xml:ns:contact-1.0")
+                nsmgr.AddNamespace("extcon", "http://www.nic.it/ITNIC-EPP/extcon-1.0")
+                Contact_id.Text = xmlDoc.SelectSingleNode("//contact:infData/contact:id", nsmgr).InnerText
+                Contact_name.Text = xmlDoc.SelectSingleNode("//contact:infData/contact:postalInfo/contact:name", nsmgr).InnerText
                 ' Optional elements are checked in the raw text first, because a missing node
                 ' makes SelectSingleNode return Nothing and .InnerText throw. The unguarded reads
                 ' (id, name, street, city, email, consentForPublishing) must be present, or
                 ' loading stops at the first missing one.
-                If InStr(txt, "contact:org") > 0 Then Contact_org.Text = elenco.SelectSingleNode("//contact:infData/contact:postalInfo/contact:org", nsmgr1).InnerText
-                Address.Text = elenco.SelectSingleNode("//contact:infData/contact:postalInfo/contact:addr/contact:street", nsmgr1).InnerText
-                City.Text = elenco.SelectSingleNode("//contact:infData/contact:postalInfo/contact:addr/contact:city", nsmgr1).InnerText
-                If InStr(txt, "contact:sp") > 0 Then State.Text = elenco.SelectSingleNode("//contact:infData/contact:postalInfo/contact:addr/contact:sp", nsmgr1).InnerText
-                If InStr(txt, "contact:pc") > 0 Then Zipcode.Text = elenco.SelectSingleNode("//contact:infData/contact:postalInfo/contact:addr/contact:pc", nsmgr1).InnerText
-                If InStr(txt, "contact:cc") > 0 Then Country.Text = elenco.SelectSingleNode("//contact:infData/contact:postalInfo/contact:addr/contact:cc", nsmgr1).InnerText
-                If InStr(txt, "contact:voice") > 0 Then Telephone.Text = elenco.SelectSingleNode("//contact:infData/contact:voice", nsmgr1).InnerText
-                Email.Text = elenco.SelectSingleNode("//contact:infData/contact:email", nsmgr1).InnerText
-                Publish.Text = elenco.SelectSingleNode("//extcon:consentForPublishing", nsmgr1).InnerText
+                If InStr(txt, "contact:org") > 0 Then Contact_org.Text = xmlDoc.SelectSingleNode("//contact:infData/contact:postalInfo/contact:org", nsmgr).InnerText
+                Address.Text = xmlDoc.SelectSingleNode("//contact:infData/contact:postalInfo/contact:addr/contact:street", nsmgr).InnerText
+                City.Text = xmlDoc.SelectSingleNode("//contact:infData/contact:postalInfo/contact:addr/contact:city", nsmgr).InnerText
+                If InStr(txt, "contact:sp") > 0 Then State.Text = xmlDoc.SelectSingleNode("//contact:infData/contact:postalInfo/contact:addr/contact:sp", nsmgr).InnerText
+                If InStr(txt, "contact:pc") > 0 Then Zipcode.Text = xmlDoc.SelectSingleNode("//contact:infData/contact:postalInfo/contact:addr/contact:pc", nsmgr).InnerText
+                If InStr(txt, "contact:cc") > 0 Then Country.Text = xmlDoc.SelectSingleNode("//contact:infData/contact:postalInfo/contact:addr/contact:cc", nsmgr).InnerText
+                If InStr(txt, "contact:voice") > 0 Then Telephone.Text = xmlDoc.SelectSingleNode("//contact:infData/contact:voice", nsmgr).InnerText
+                Email.Text = xmlDoc.SelectSingleNode("//contact:infData/contact:email", nsmgr).InnerText
+                Publish.Text = xmlDoc.SelectSingleNode("//extcon:consentForPublishing", nsmgr).InnerText
                 If InStr(txt, "extcon:registrant") > 0 Then
-                    Contact_nt.Text = elenco.SelectSingleNode("//extcon:registrant/extcon:nationalityCode", nsmgr1).InnerText
-                    Contact_type.Text = elenco.SelectSingleNode("//extcon:registrant/extcon:entityType", nsmgr1).InnerText
+                    Contact_nt.Text = xmlDoc.SelectSingleNode("//extcon:registrant/extcon:nationalityCode", nsmgr).InnerText
+                    Contact_type.Text = xmlDoc.SelectSingleNode("//extcon:registrant/extcon:entityType", nsmgr).InnerText
                     ComboEntity.Enabled = False
                     ' Reverse of the combo mapping (type 3 selects index 2). A school code below
                     ' overrides this with index 7 to 9. A non-numeric entityType throws, and the
                     ' Catch then leaves the later fields unfilled.
                     ComboEntity.SelectedIndex = CInt(Contact_type.Text) - 1
-                    If InStr(txt, "extcon:regCode") > 0 Then Contact_cf.Text = elenco.SelectSingleNode("//extcon:registrant/extcon:regCode", nsmgr1).InnerText
+                    If InStr(txt, "extcon:regCode") > 0 Then Contact_cf.Text = xmlDoc.SelectSingleNode("//extcon:registrant/extcon:regCode", nsmgr).InnerText
                     If InStr(txt, "extcon:schoolCode") > 0 Then
-                        Schoolcode.Text = elenco.SelectSingleNode("//extcon:registrant/extcon:schoolCode", nsmgr1).InnerText
+                        Schoolcode.Text = xmlDoc.SelectSingleNode("//extcon:registrant/extcon:schoolCode", nsmgr).InnerText
                         Select Case CInt(Contact_type.Text)
                             Case 2
                                 ComboEntity.SelectedIndex = 7
@@ -89,7 +89,7 @@ Public Class Frm_creacontatto
                 Contact_type.Enabled = False
                 Contact_cf.Enabled = False
                 ComboEntity.Enabled = False
-            Catch aa As Exception
+            Catch ex As Exception
                 MsgBox("Impossibile leggere la risposta XML", vbOKOnly + vbInformation, generale.str_titolo_app)
             End Try
         End If

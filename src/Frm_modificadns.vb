@@ -6,13 +6,13 @@ Public Class Frm_modificadns
         Dim doc As New System.Xml.XmlDocument
         Try
             doc.LoadXml(testo)
-            Dim nsmrt As XmlNamespaceManager
-            nsmrt = New XmlNamespaceManager(doc.NameTable)
+            Dim nsmgr As XmlNamespaceManager
+            nsmgr = New XmlNamespaceManager(doc.NameTable)
             ' The "domain" prefix in the XPath resolves only through this manager; without it
             ' SelectNodes throws.
-            nsmrt.AddNamespace("domain", "urn:ietf:params:xml:ns:domain-1.0")
+            nsmgr.AddNamespace("domain", "urn:ietf:params:xml:ns:domain-1.0")
             Dim xnList As XmlNodeList
-            xnList = doc.SelectNodes("//domain:hostName", nsmrt)
+            xnList = doc.SelectNodes("//domain:hostName", nsmgr)
             For Each node As XmlNode In xnList
                 d = d + 1
                 ' Only the first six hostName entries, in document order, fill Dns1 to Dns6; any
@@ -39,7 +39,7 @@ Public Class Frm_modificadns
                 End If
             Next
 
-            nsmrt = Nothing
+            nsmgr = Nothing
             xnList = Nothing
             doc = Nothing
         Catch

@@ -69,8 +69,8 @@ Partial Public Class Frm_principale
 
     Private Sub CmdStrSettings_Click(sender As Object, e As EventArgs) Handles CmdStrSettings.Click
         ' Chiudo eventuali altre finestre aperte
-        For Each crda As Frm_settings In Application.OpenForms.OfType(Of Frm_settings).ToList()
-            crda.Close()
+        For Each f As Frm_settings In Application.OpenForms.OfType(Of Frm_settings).ToList()
+            f.Close()
         Next
 
         Dim frm As New Frm_settings
@@ -211,28 +211,28 @@ Partial Public Class Frm_principale
             label = ""
         End If
 
-        Dim xx As Object
-        xx = node.ChildNodes
-        If xx.Count > 0 Then
-            For Each axx In xx
-                readrecXML(axx)
+        Dim figli As Object
+        figli = node.ChildNodes
+        If figli.Count > 0 Then
+            For Each figlio In figli
+                readrecXML(figlio)
             Next
         End If
 
     End Sub
 
     Public Sub ModPasswd(sender As Object, e As System.EventArgs)
-        Dim aa As String = GetXML("new-password")
-        Dim aouv = Application.OpenForms.OfType(Of Frm_modificapassword).FirstOrDefault()
+        Dim res As String = GetXML("new-password")
+        Dim frm_password = Application.OpenForms.OfType(Of Frm_modificapassword).FirstOrDefault()
 
         ' Only an exact "<lang>it</lang>" in the template is replaced.
-        aa = Replace(aa, "<lang>it</lang>", "<lang>" & LCase(Lang.Text) & "</lang>")
-        aa = Replace(aa, "[EPPUSERNAME]", Ecomm(Registrar.Text))
-        aa = Replace(aa, "[EPPPASSWORD]", Ecomm(aouv.Oldpasswd.Text))
-        aa = Replace(aa, "[NEWPASSWORD]", Ecomm(aouv.Newpasswd.Text))
-        aa = Replace(aa, "[CLIENTTRID]", StrRnd())
+        res = Replace(res, "<lang>it</lang>", "<lang>" & LCase(Lang.Text) & "</lang>")
+        res = Replace(res, "[EPPUSERNAME]", Ecomm(Registrar.Text))
+        res = Replace(res, "[EPPPASSWORD]", Ecomm(frm_password.Oldpasswd.Text))
+        res = Replace(res, "[NEWPASSWORD]", Ecomm(frm_password.Newpasswd.Text))
+        res = Replace(res, "[CLIENTTRID]", StrRnd())
 
-        TextBox1.Text = aa
+        TextBox1.Text = res
         ' When VerificaXML is checked the XML is only shown, not sent, and the form still closes.
         If VerificaXML.Checked = False Then
             CmdSendEPP_Click(sender, e)
@@ -240,7 +240,7 @@ Partial Public Class Frm_principale
             If InStr(TextBox1.Text, "<result code=" & Chr(34) & "1000" & Chr(34) & ">") Then
                 MsgBox("Password modificata con successo.", vbInformation, str_titolo_app)
                 ' Updated before logout and login so the new session uses the new password.
-                Password.Text = aouv.Newpasswd.Text
+                Password.Text = frm_password.Newpasswd.Text
                 CmdLogout_Click(sender, e)
 
 
@@ -294,25 +294,25 @@ Partial Public Class Frm_principale
             End If
         End If
 
-        aouv.Close()
+        frm_password.Close()
     End Sub
 
     Private Sub CmdConInfo_Click(sender As Object, e As EventArgs) Handles CmdConInfo.Click
-        Dim strad As String
+        Dim strID As String
 
-        strad = InputBox("Inserire il contact-id", "Epp Client - Gestione contatti")
-        If strad <> "" Then
-            info_contact(strad, sender, e)
+        strID = InputBox("Inserire il contact-id", "Epp Client - Gestione contatti")
+        If strID <> "" Then
+            info_contact(strID, sender, e)
 
         End If
     End Sub
 
     Private Sub info_contact(id As String, sender As Object, e As EventArgs)
-        Dim cn As String = GetXML("info-contact")
-        cn = Replace(cn, "[CONTACT-ID]", id)
-        cn = Replace(cn, "[CLIENTTRID]", StrRnd())
+        Dim res As String = GetXML("info-contact")
+        res = Replace(res, "[CONTACT-ID]", id)
+        res = Replace(res, "[CLIENTTRID]", StrRnd())
 
-        TextBox1.Text = cn
+        TextBox1.Text = res
         If VerificaXML.Checked = False Then
             CmdSendEPP_Click(sender, e)
 
@@ -322,8 +322,8 @@ Partial Public Class Frm_principale
 
     Private Sub CmdConCheck_Click(sender As Object, e As EventArgs) Handles CmdConCheck.Click
         ' Chiudo eventuali altre finestre aperte
-        For Each crda As Frm_checkcontatti In Application.OpenForms.OfType(Of Frm_checkcontatti).ToList()
-            crda.Close()
+        For Each f As Frm_checkcontatti In Application.OpenForms.OfType(Of Frm_checkcontatti).ToList()
+            f.Close()
         Next
 
         Dim frm As New Frm_checkcontatti
@@ -332,85 +332,85 @@ Partial Public Class Frm_principale
     End Sub
 
     Public Sub check_contact(sender As Object, e As EventArgs)
-        Dim cn As String = GetXML("check-contact")
-        Dim aoc = Application.OpenForms.OfType(Of Frm_checkcontatti).FirstOrDefault()
+        Dim res As String = GetXML("check-contact")
+        Dim frm_check = Application.OpenForms.OfType(Of Frm_checkcontatti).FirstOrDefault()
         Dim str As String = ""
 
         ' Empty boxes add nothing. If all five are empty, the id element is removed from the
         ' template entirely.
-        If aoc.id1.Text <> "" Then
-            str = str & "<contact:id>" & aoc.id1.Text & "</contact:id>"
+        If frm_check.id1.Text <> "" Then
+            str = str & "<contact:id>" & frm_check.id1.Text & "</contact:id>"
         End If
 
-        If aoc.id2.Text <> "" Then
-            str = str & "<contact:id>" & aoc.id2.Text & "</contact:id>"
+        If frm_check.id2.Text <> "" Then
+            str = str & "<contact:id>" & frm_check.id2.Text & "</contact:id>"
         End If
 
-        If aoc.id3.Text <> "" Then
-            str = str & "<contact:id>" & aoc.id3.Text & "</contact:id>"
+        If frm_check.id3.Text <> "" Then
+            str = str & "<contact:id>" & frm_check.id3.Text & "</contact:id>"
         End If
 
-        If aoc.id4.Text <> "" Then
-            str = str & "<contact:id>" & aoc.id4.Text & "</contact:id>"
+        If frm_check.id4.Text <> "" Then
+            str = str & "<contact:id>" & frm_check.id4.Text & "</contact:id>"
         End If
 
-        If aoc.id5.Text <> "" Then
-            str = str & "<contact:id>" & aoc.id5.Text & "</contact:id>"
+        If frm_check.id5.Text <> "" Then
+            str = str & "<contact:id>" & frm_check.id5.Text & "</contact:id>"
         End If
 
         ' The template must contain this exact element for the replacement to happen.
-        cn = Replace(cn, "<contact:id>[CONTACT-ID]</contact:id>", str)
-        cn = Replace(cn, "[CLIENTTRID]", StrRnd())
+        res = Replace(res, "<contact:id>[CONTACT-ID]</contact:id>", str)
+        res = Replace(res, "[CLIENTTRID]", StrRnd())
 
-        TextBox1.Text = cn
+        TextBox1.Text = res
         If VerificaXML.Checked = False Then
             CmdSendEPP_Click(sender, e)
             If InStr(TextBox1.Text, "<result code=" & Chr(34) & "1000" & Chr(34) & ">") Then
-                aoc.Close()
+                frm_check.Close()
             Else
                 MsgBox("Comando fallito.", vbInformation, str_titolo_app)
             End If
         End If
 
-        aoc.Close()
+        frm_check.Close()
     End Sub
 
     Public Sub check_domain(sender As Object, e As EventArgs)
-        Dim aoc = Application.OpenForms.OfType(Of Frm_checkdomini).FirstOrDefault()
+        Dim frm_check = Application.OpenForms.OfType(Of Frm_checkdomini).FirstOrDefault()
         Dim str As String = ""
 
-        If aoc.Dom1.Text <> "" Then
-            str = str & "<domain:name>" & aoc.Dom1.Text & "</domain:name>"
+        If frm_check.Dom1.Text <> "" Then
+            str = str & "<domain:name>" & frm_check.Dom1.Text & "</domain:name>"
         End If
 
-        If aoc.Dom2.Text <> "" Then
-            str = str & "<domain:name>" & aoc.Dom2.Text & "</domain:name>"
+        If frm_check.Dom2.Text <> "" Then
+            str = str & "<domain:name>" & frm_check.Dom2.Text & "</domain:name>"
         End If
 
-        If aoc.Dom3.Text <> "" Then
-            str = str & "<domain:name>" & aoc.Dom3.Text & "</domain:name>"
+        If frm_check.Dom3.Text <> "" Then
+            str = str & "<domain:name>" & frm_check.Dom3.Text & "</domain:name>"
         End If
 
-        If aoc.Dom4.Text <> "" Then
-            str = str & "<domain:name>" & aoc.Dom4.Text & "</domain:name>"
+        If frm_check.Dom4.Text <> "" Then
+            str = str & "<domain:name>" & frm_check.Dom4.Text & "</domain:name>"
         End If
 
-        If aoc.Dom5.Text <> "" Then
-            str = str & "<domain:name>" & aoc.Dom5.Text & "</domain:name>"
+        If frm_check.Dom5.Text <> "" Then
+            str = str & "<domain:name>" & frm_check.Dom5.Text & "</domain:name>"
         End If
 
         ' Unlike check_contact, the form stays open when the command fails or is not sent.
-        Dim cn As String = GetXML("check-domain")
+        Dim res As String = GetXML("check-domain")
 
-        cn = Replace(cn, "<domain:name>[DOMAIN]</domain:name>", str)
-        cn = Replace(cn, "[CLIENTTRID]", StrRnd())
+        res = Replace(res, "<domain:name>[DOMAIN]</domain:name>", str)
+        res = Replace(res, "[CLIENTTRID]", StrRnd())
 
-        TextBox1.Text = cn
+        TextBox1.Text = res
         If VerificaXML.Checked = False Then
             CmdSendEPP_Click(sender, e)
 
             If InStr(TextBox1.Text, "<result code=" & Chr(34) & "1000" & Chr(34) & ">") Then
-                aoc.Close()
+                frm_check.Close()
             Else
                 MsgBox("Comando fallito.", vbInformation, str_titolo_app)
             End If
@@ -422,8 +422,8 @@ Partial Public Class Frm_principale
         TextBox1.Text = ""
 
         ' Chiudo eventuali altre finestre aperte
-        For Each crda As Frm_creacontatto In Application.OpenForms.OfType(Of Frm_creacontatto).ToList()
-            crda.Close()
+        For Each f As Frm_creacontatto In Application.OpenForms.OfType(Of Frm_creacontatto).ToList()
+            f.Close()
         Next
         Dim frm As New Frm_creacontatto
         frm.Show()
@@ -431,23 +431,23 @@ Partial Public Class Frm_principale
     End Sub
 
     Private Sub CmdConModifica_Click(sender As Object, e As EventArgs) Handles CmdConModifica.Click
-        Dim strad As String
+        Dim strID As String
 
-        strad = InputBox("Inserire il contact-id", "Epp Client - Modifica contatto")
-        If strad <> "" Then
-            info_contact(strad, sender, e)
+        strID = InputBox("Inserire il contact-id", "Epp Client - Modifica contatto")
+        If strID <> "" Then
+            info_contact(strID, sender, e)
 
             ' Relies on info_contact leaving the reply in TextBox1. With VerificaXML checked it
             ' holds the request instead, so the error is shown.
             If InStr(TextBox1.Text, "<result code=" & Chr(34) & "1000" & Chr(34) & ">") Then
                 ' Chiudo eventuali altre finestre aperte
-                For Each crda As Frm_creacontatto In Application.OpenForms.OfType(Of Frm_creacontatto).ToList()
-                    crda.Close()
+                For Each f As Frm_creacontatto In Application.OpenForms.OfType(Of Frm_creacontatto).ToList()
+                    f.Close()
                 Next
                 Dim frm As New Frm_creacontatto
                 frm.Show()
                 ' Assigned after Show, so the form's Load handler runs before Contact_id is set.
-                frm.Contact_id.Text = strad
+                frm.Contact_id.Text = strID
             Else
                 MsgBox("Impossibile caricare i dati del contatto", vbInformation, str_titolo_app)
             End If

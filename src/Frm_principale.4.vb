@@ -69,7 +69,7 @@ Partial Public Class Frm_principale
 
         TextBox1.Text = strcontact
 
-        Dim frm_dom4 As Frm_creadominio
+        Dim frm_dom As Frm_creadominio
 
         ' With VerificaXML checked, the XML is only shown in TextBox1. Nothing is sent and the
         ' contact form stays open.
@@ -84,11 +84,11 @@ Partial Public Class Frm_principale
                 If procedura = True Then
                     id1 = frm_cont.Contact_id.Text
                     frm_cont.Close()
-                    For Each frm_dom4 In Application.OpenForms.OfType(Of Frm_creadominio)().ToList
-                        frm_dom4.Close()
+                    For Each frm_dom In Application.OpenForms.OfType(Of Frm_creadominio)().ToList
+                        frm_dom.Close()
                     Next
-                    frm_dom4 = New Frm_creadominio
-                    frm_dom4.Show()
+                    frm_dom = New Frm_creadominio
+                    frm_dom.Show()
                     Exit Sub
                 End If
                 frm_cont.Close()
@@ -141,13 +141,13 @@ Partial Public Class Frm_principale
     End Sub
 
     Private Sub CmdDomCheck_Click(sender As System.Object, e As System.EventArgs) Handles CmdDomCheck.Click
-        Dim frm_sd1 As Frm_checkdomini
+        Dim frm_check As Frm_checkdomini
         ' Only one instance is kept: any open check form is closed before a new one is shown.
-        For Each frm_sd1 In Application.OpenForms.OfType(Of Frm_checkdomini)().ToList
-            frm_sd1.Close()
+        For Each frm_check In Application.OpenForms.OfType(Of Frm_checkdomini)().ToList
+            frm_check.Close()
         Next
-        frm_sd1 = New Frm_checkdomini
-        frm_sd1.Show()
+        frm_check = New Frm_checkdomini
+        frm_check.Show()
     End Sub
 
     Sub Infodomain(Domain As String, Authinfo As String, sender As Object, e As EventArgs)
@@ -176,86 +176,86 @@ Partial Public Class Frm_principale
     End Sub
 
     Sub create_domain(sender As Object, e As EventArgs)
-        Dim frm_crea3 As Frm_creadominio = Application.OpenForms.OfType(Of Frm_creadominio)().FirstOrDefault
+        Dim frm_crea As Frm_creadominio = Application.OpenForms.OfType(Of Frm_creadominio)().FirstOrDefault
         ' The template allows up to six name servers. The registration period is always 1 year.
         Dim str_domain As String = GetXML("create-domain-6dns")
-        str_domain = Replace(str_domain, "[DOMAIN]", frm_crea3.Domain.Text)
+        str_domain = Replace(str_domain, "[DOMAIN]", frm_crea.Domain.Text)
         str_domain = Replace(str_domain, "[DOMAIN-YEARS]", "1")
 
         ' Only filled Ns boxes produce a hostAttr, so gaps collapse. For example, Ns1 and Ns3
         ' filled with Ns2 empty gives two entries, in that order. An IP typed beside an empty Ns
         ' box is dropped with it.
         Dim strnamesr As String = ""
-        If frm_crea3.Ns1.Text <> "" Then
+        If frm_crea.Ns1.Text <> "" Then
             strnamesr = strnamesr & "<domain:hostAttr>" & vbNewLine
-            strnamesr = strnamesr & "<domain:hostName>" & frm_crea3.Ns1.Text & "</domain:hostName>" & vbNewLine
-            If frm_crea3.Ip1.Text <> "" Then
-                strnamesr = strnamesr & "<domain:hostAddr ip=""v4"">" & frm_crea3.Ip1.Text & "</domain:hostAddr>" & vbNewLine
+            strnamesr = strnamesr & "<domain:hostName>" & frm_crea.Ns1.Text & "</domain:hostName>" & vbNewLine
+            If frm_crea.Ip1.Text <> "" Then
+                strnamesr = strnamesr & "<domain:hostAddr ip=""v4"">" & frm_crea.Ip1.Text & "</domain:hostAddr>" & vbNewLine
             End If
-            If frm_crea3.Ip16.Text <> "" Then
-                strnamesr = strnamesr & "<domain:hostAddr ip=""v6"">" & frm_crea3.Ip16.Text & "</domain:hostAddr>" & vbNewLine
+            If frm_crea.Ip16.Text <> "" Then
+                strnamesr = strnamesr & "<domain:hostAddr ip=""v6"">" & frm_crea.Ip16.Text & "</domain:hostAddr>" & vbNewLine
             End If
             strnamesr = strnamesr & "</domain:hostAttr>" & vbNewLine
         End If
-        If frm_crea3.Ns2.Text <> "" Then
+        If frm_crea.Ns2.Text <> "" Then
             strnamesr = strnamesr & "<domain:hostAttr>" & vbNewLine
-            strnamesr = strnamesr & "<domain:hostName>" & frm_crea3.Ns2.Text & "</domain:hostName>" & vbNewLine
-            If frm_crea3.Ip2.Text <> "" Then
-                strnamesr = strnamesr & "<domain:hostAddr ip=""v4"">" & frm_crea3.Ip2.Text & "</domain:hostAddr>" & vbNewLine
+            strnamesr = strnamesr & "<domain:hostName>" & frm_crea.Ns2.Text & "</domain:hostName>" & vbNewLine
+            If frm_crea.Ip2.Text <> "" Then
+                strnamesr = strnamesr & "<domain:hostAddr ip=""v4"">" & frm_crea.Ip2.Text & "</domain:hostAddr>" & vbNewLine
             End If
-            If frm_crea3.Ip26.Text <> "" Then
-                strnamesr = strnamesr & "<domain:hostAddr ip=""v6"">" & frm_crea3.Ip26.Text & "</domain:hostAddr>" & vbNewLine
+            If frm_crea.Ip26.Text <> "" Then
+                strnamesr = strnamesr & "<domain:hostAddr ip=""v6"">" & frm_crea.Ip26.Text & "</domain:hostAddr>" & vbNewLine
             End If
             strnamesr = strnamesr & "</domain:hostAttr>" & vbNewLine
         End If
-        If frm_crea3.Ns3.Text <> "" Then
+        If frm_crea.Ns3.Text <> "" Then
             strnamesr = strnamesr & "<domain:hostAttr>" & vbNewLine
-            strnamesr = strnamesr & "<domain:hostName>" & frm_crea3.Ns3.Text & "</domain:hostName>" & vbNewLine
-            If frm_crea3.Ip3.Text <> "" Then
-                strnamesr = strnamesr & "<domain:hostAddr ip=""v4"">" & frm_crea3.Ip3.Text & "</domain:hostAddr>" & vbNewLine
+            strnamesr = strnamesr & "<domain:hostName>" & frm_crea.Ns3.Text & "</domain:hostName>" & vbNewLine
+            If frm_crea.Ip3.Text <> "" Then
+                strnamesr = strnamesr & "<domain:hostAddr ip=""v4"">" & frm_crea.Ip3.Text & "</domain:hostAddr>" & vbNewLine
             End If
-            If frm_crea3.Ip36.Text <> "" Then
-                strnamesr = strnamesr & "<domain:hostAddr ip=""v6"">" & frm_crea3.Ip36.Text & "</domain:hostAddr>" & vbNewLine
+            If frm_crea.Ip36.Text <> "" Then
+                strnamesr = strnamesr & "<domain:hostAddr ip=""v6"">" & frm_crea.Ip36.Text & "</domain:hostAddr>" & vbNewLine
             End If
             strnamesr = strnamesr & "</domain:hostAttr>" & vbNewLine
         End If
-        If frm_crea3.Ns4.Text <> "" Then
+        If frm_crea.Ns4.Text <> "" Then
             strnamesr = strnamesr & "<domain:hostAttr>" & vbNewLine
-            strnamesr = strnamesr & "<domain:hostName>" & frm_crea3.Ns4.Text & "</domain:hostName>" & vbNewLine
-            If frm_crea3.Ip4.Text <> "" Then
-                strnamesr = strnamesr & "<domain:hostAddr ip=""v4"">" & frm_crea3.Ip4.Text & "</domain:hostAddr>" & vbNewLine
+            strnamesr = strnamesr & "<domain:hostName>" & frm_crea.Ns4.Text & "</domain:hostName>" & vbNewLine
+            If frm_crea.Ip4.Text <> "" Then
+                strnamesr = strnamesr & "<domain:hostAddr ip=""v4"">" & frm_crea.Ip4.Text & "</domain:hostAddr>" & vbNewLine
             End If
-            If frm_crea3.Ip46.Text <> "" Then
-                strnamesr = strnamesr & "<domain:hostAddr ip=""v6"">" & frm_crea3.Ip46.Text & "</domain:hostAddr>" & vbNewLine
+            If frm_crea.Ip46.Text <> "" Then
+                strnamesr = strnamesr & "<domain:hostAddr ip=""v6"">" & frm_crea.Ip46.Text & "</domain:hostAddr>" & vbNewLine
             End If
             strnamesr = strnamesr & "</domain:hostAttr>" & vbNewLine
         End If
-        If frm_crea3.Ns5.Text <> "" Then
+        If frm_crea.Ns5.Text <> "" Then
             strnamesr = strnamesr & "<domain:hostAttr>" & vbNewLine
-            strnamesr = strnamesr & "<domain:hostName>" & frm_crea3.Ns5.Text & "</domain:hostName>" & vbNewLine
-            If frm_crea3.Ip5.Text <> "" Then
-                strnamesr = strnamesr & "<domain:hostAddr ip=""v4"">" & frm_crea3.Ip5.Text & "</domain:hostAddr>" & vbNewLine
+            strnamesr = strnamesr & "<domain:hostName>" & frm_crea.Ns5.Text & "</domain:hostName>" & vbNewLine
+            If frm_crea.Ip5.Text <> "" Then
+                strnamesr = strnamesr & "<domain:hostAddr ip=""v4"">" & frm_crea.Ip5.Text & "</domain:hostAddr>" & vbNewLine
             End If
-            If frm_crea3.Ip56.Text <> "" Then
-                strnamesr = strnamesr & "<domain:hostAddr ip=""v6"">" & frm_crea3.Ip56.Text & "</domain:hostAddr>" & vbNewLine
+            If frm_crea.Ip56.Text <> "" Then
+                strnamesr = strnamesr & "<domain:hostAddr ip=""v6"">" & frm_crea.Ip56.Text & "</domain:hostAddr>" & vbNewLine
             End If
             strnamesr = strnamesr & "</domain:hostAttr>" & vbNewLine
         End If
-        If frm_crea3.Ns6.Text <> "" Then
+        If frm_crea.Ns6.Text <> "" Then
             strnamesr = strnamesr & "<domain:hostAttr>" & vbNewLine
-            strnamesr = strnamesr & "<domain:hostName>" & frm_crea3.Ns6.Text & "</domain:hostName>" & vbNewLine
-            If frm_crea3.Ip6.Text <> "" Then
-                strnamesr = strnamesr & "<domain:hostAddr ip=""v4"">" & frm_crea3.Ip6.Text & "</domain:hostAddr>" & vbNewLine
+            strnamesr = strnamesr & "<domain:hostName>" & frm_crea.Ns6.Text & "</domain:hostName>" & vbNewLine
+            If frm_crea.Ip6.Text <> "" Then
+                strnamesr = strnamesr & "<domain:hostAddr ip=""v4"">" & frm_crea.Ip6.Text & "</domain:hostAddr>" & vbNewLine
             End If
-            If frm_crea3.Ip66.Text <> "" Then
-                strnamesr = strnamesr & "<domain:hostAddr ip=""v6"">" & frm_crea3.Ip66.Text & "</domain:hostAddr>" & vbNewLine
+            If frm_crea.Ip66.Text <> "" Then
+                strnamesr = strnamesr & "<domain:hostAddr ip=""v6"">" & frm_crea.Ip66.Text & "</domain:hostAddr>" & vbNewLine
             End If
             strnamesr = strnamesr & "</domain:hostAttr>" & vbNewLine
         End If
         str_domain = Replace(str_domain, "[NS]", strnamesr)
 
-        str_domain = Replace(str_domain, "[REGISTRANT-ID]", Ecomm(frm_crea3.Registrant_id.Text))
-        str_domain = Replace(str_domain, "[AUTHCODE]", Ecomm(frm_crea3.Authinfo.Text))
+        str_domain = Replace(str_domain, "[REGISTRANT-ID]", Ecomm(frm_crea.Registrant_id.Text))
+        str_domain = Replace(str_domain, "[AUTHCODE]", Ecomm(frm_crea.Authinfo.Text))
         str_domain = Replace(str_domain, "[CLIENTTRID]", StrRnd)
 
         TextBox1.Text = str_domain
@@ -264,7 +264,7 @@ Partial Public Class Frm_principale
             ' On success the domain form closes. In the chained flow the success message is shown
             ' and the flow is ended. On failure the form stays open with its input.
             If InStr(TextBox1.Text, "<result code=""1000"">") Then
-                frm_crea3.Close()
+                frm_crea.Close()
                 If procedura = True Then
                     MsgBox("Registrazione effettuata con successo.", MsgBoxStyle.Information, str_titolo_app)
                     esciprocedura()
@@ -292,13 +292,13 @@ Partial Public Class Frm_principale
             ' The contacts form opens only if the info query returned code 1000. LabelDominio is
             ' set after Show, so it is empty during the form's Load.
             If InStr(TextBox1.Text, "<result code=""1000"">") Then
-                Dim frm_infd As Frm_cambiacontatti
-                For Each frm_infd In Application.OpenForms.OfType(Of Frm_cambiacontatti)().ToList
-                    frm_infd.Close()
+                Dim frm_cambia As Frm_cambiacontatti
+                For Each frm_cambia In Application.OpenForms.OfType(Of Frm_cambiacontatti)().ToList
+                    frm_cambia.Close()
                 Next
-                frm_infd = New Frm_cambiacontatti
-                frm_infd.Show()
-                frm_infd.LabelDominio.Text = strdominio
+                frm_cambia = New Frm_cambiacontatti
+                frm_cambia.Show()
+                frm_cambia.LabelDominio.Text = strdominio
             Else
                 MsgBox("Impossibile caricare i dati del dominio.", MsgBoxStyle.Information, str_titolo_app)
             End If
@@ -311,17 +311,17 @@ Partial Public Class Frm_principale
         Dim xrem As String = ""
         Dim xrem1 As String = ""
         Dim xchange As String = ""
-        Dim frm_datid As Frm_cambiacontatti = Application.OpenForms.OfType(Of Frm_cambiacontatti)().FirstOrDefault
+        Dim frm_cambia As Frm_cambiacontatti = Application.OpenForms.OfType(Of Frm_cambiacontatti)().FirstOrDefault
         Dim StrDom As String = GetXML("change-admin-registrant")
-        StrDom = Replace(StrDom, "[DOMAIN]", frm_datid.LabelDominio.Text)
+        StrDom = Replace(StrDom, "[DOMAIN]", frm_cambia.LabelDominio.Text)
 
         ' Each change is added only when its box is filled. If both are empty, no domain:chg
         ' element is sent.
-        If frm_datid.Newreg.Text <> "" Then
-            xchange = xchange & "<domain:registrant>" & Ecomm(frm_datid.Newreg.Text) & "</domain:registrant>"
+        If frm_cambia.Newreg.Text <> "" Then
+            xchange = xchange & "<domain:registrant>" & Ecomm(frm_cambia.Newreg.Text) & "</domain:registrant>"
         End If
-        If frm_datid.Newauthinfo.Text <> "" Then
-            xchange = xchange & "<domain:authInfo><domain:pw>" & Ecomm(frm_datid.Newauthinfo.Text) & "</domain:pw></domain:authInfo>"
+        If frm_cambia.Newauthinfo.Text <> "" Then
+            xchange = xchange & "<domain:authInfo><domain:pw>" & Ecomm(frm_cambia.Newauthinfo.Text) & "</domain:pw></domain:authInfo>"
         End If
         If xchange <> "" Then
             xchange = "<domain:chg>" & xchange & "</domain:chg>"
@@ -338,7 +338,7 @@ Partial Public Class Frm_principale
 
         TextBox1.Text = StrDom
         ' The form closes before the send, so its input is gone whatever the result.
-        frm_datid.Close()
+        frm_cambia.Close()
 
         If VerificaXML.Checked = False Then
             CmdSendEPP_Click(sender, e)

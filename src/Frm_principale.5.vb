@@ -138,8 +138,8 @@ Partial Public Class Frm_principale
 	End Sub
 	Private Sub CmdDomSetstato_Click(sender As Object, e As EventArgs) Handles CmdDomSetstato.Click
 		' Any open status form is closed first, so only one instance is ever open.
-		For Each formae In Application.OpenForms.OfType(Of Frm_setstato).ToList()
-			formae.Close()
+		For Each f In Application.OpenForms.OfType(Of Frm_setstato).ToList()
+			f.Close()
 		Next
 		Dim setstato As New Frm_setstato
 		setstato.Show()
@@ -169,25 +169,25 @@ Partial Public Class Frm_principale
 		Application.OpenForms.OfType(Of Frm_setstato)().FirstOrDefault()?.Close()
 	End Sub
 	Private Sub CmdDomQuerytransfer_Click(sender As Object, e As EventArgs) Handles CmdDomQuerytransfer.Click
-		Dim domaine As String = InputBox("Inserire il dominio", "Epp Client - Gestione trasferimenti")
-		If domaine <> "" Then
+		Dim dominio As String = InputBox("Inserire il dominio", "Epp Client - Gestione trasferimenti")
+		If dominio <> "" Then
 			Dim authinfo As String = InputBox("Inserire il codice authinfo.", "Epp Client - Gestione trasferimenti")
 			' Both the domain and the authinfo are required; an empty authinfo cancels the
 			' command.
-			If domaine <> "" And authinfo <> "" Then
-				transfDomain(domaine, "query", authinfo, sender, e)
+			If dominio <> "" And authinfo <> "" Then
+				transfDomain(dominio, "query", authinfo, sender, e)
 			End If
 		End If
 	End Sub
 	Public Sub transfDomain(ByVal Domain As String, ByVal action As String, ByVal strauthinfo As String, ByVal sender As Object, ByVal e As System.EventArgs)
 		Dim xmlapp As String
-		Dim fform = Application.OpenForms().OfType(Of Frm_trasfdomini).FirstOrDefault()
+		Dim frm_trasf = Application.OpenForms().OfType(Of Frm_trasfdomini).FirstOrDefault()
 		xmlapp = ""
-		If fform IsNot Nothing Then
+		If frm_trasf IsNot Nothing Then
 			' The new-registrant template is used only when the transfer form is open, Registrant
 			' is filled in and the action is "request". Every other case uses the plain start
 			' template.
-			If fform.Registrant.Text <> "" And action = "request" Then
+			If frm_trasf.Registrant.Text <> "" And action = "request" Then
 				xmlapp = GetXML("transfer-domain-new-registrant")
 			Else
 				xmlapp = GetXML("transfer-domain-start")
@@ -205,10 +205,10 @@ Partial Public Class Frm_principale
 		' is already gone.
 		If strauthinfo <> "" Then xmlapp = Replace(xmlapp, "[AUTHCODE]", Ecomm(strauthinfo))
 		xmlapp = Replace(xmlapp, "[DOMAIN]", Domain)
-		If fform IsNot Nothing Then
-			xmlapp = Replace(xmlapp, "[AUTHCODE]", Ecomm(fform.Authinfo.Text))
-			xmlapp = Replace(xmlapp, "[CONTACT-ID]", Ecomm(fform.Registrant.Text))
-			xmlapp = Replace(xmlapp, "[NEWAUTHCODE]", Ecomm(fform.Newauthinfo.Text))
+		If frm_trasf IsNot Nothing Then
+			xmlapp = Replace(xmlapp, "[AUTHCODE]", Ecomm(frm_trasf.Authinfo.Text))
+			xmlapp = Replace(xmlapp, "[CONTACT-ID]", Ecomm(frm_trasf.Registrant.Text))
+			xmlapp = Replace(xmlapp, "[NEWAUTHCODE]", Ecomm(frm_trasf.Newauthinfo.Text))
 		End If
 		xmlapp = Replace(xmlapp, "[CLIENTTRID]", StrRnd)
 		TextBox1.Text = xmlapp
@@ -216,17 +216,17 @@ Partial Public Class Frm_principale
 		CmdSendEPP_Click(sender, e)
 	End Sub
 	Private Sub CmdDomDenytransfer_Click(sender As Object, e As EventArgs) Handles CmdDomDenytransfer.Click
-		Dim domaine As String = InputBox("Inserire il dominio", "Epp Client - Gestione trasferimenti")
-		If domaine <> "" Then
+		Dim dominio As String = InputBox("Inserire il dominio", "Epp Client - Gestione trasferimenti")
+		If dominio <> "" Then
 			Dim authinfo As String = InputBox("Inserire authinfo", "Epp Client - Gestione trasferimenti")
-			If domaine <> "" And authinfo <> "" Then
-				transfDomain(domaine, "reject", authinfo, sender, e)
+			If dominio <> "" And authinfo <> "" Then
+				transfDomain(dominio, "reject", authinfo, sender, e)
 			End If
 		End If
 	End Sub
 	Private Sub CmdDomStarttransfer_Click(sender As Object, e As EventArgs) Handles CmdDomStarttransfer.Click
-		For Each formae In Application.OpenForms.OfType(Of Frm_trasfdomini).ToList()
-			formae.Close()
+		For Each f In Application.OpenForms.OfType(Of Frm_trasfdomini).ToList()
+			f.Close()
 		Next
 		Dim transfdomini As New Frm_trasfdomini
 		transfdomini.Show()
@@ -267,14 +267,14 @@ Partial Public Class Frm_principale
 			Dim dataq As DateTimeOffset
 			Try
 				xmlDoc.LoadXml(TextBox2.Text)
-				Dim nsmgrx As New Xml.XmlNamespaceManager(xmlDoc.NameTable)
-				nsmgrx.AddNamespace("epp", "urn:ietf:params:xml:ns:epp-1.0")
-				id_messaggio = xmlDoc.SelectSingleNode("//epp:response/epp:msgQ", nsmgrx).Attributes("id").Value
-				msg_messaggio = xmlDoc.SelectSingleNode("//epp:response/epp:msgQ/epp:msg", nsmgrx).InnerText
+				Dim nsmgr As New Xml.XmlNamespaceManager(xmlDoc.NameTable)
+				nsmgr.AddNamespace("epp", "urn:ietf:params:xml:ns:epp-1.0")
+				id_messaggio = xmlDoc.SelectSingleNode("//epp:response/epp:msgQ", nsmgr).Attributes("id").Value
+				msg_messaggio = xmlDoc.SelectSingleNode("//epp:response/epp:msgQ/epp:msg", nsmgr).InnerText
 				' qDate is parsed with the invariant culture so the result does not depend on the
 				' machine's regional settings.
-				dataq = DateTimeOffset.Parse(xmlDoc.SelectSingleNode("//epp:response/epp:msgQ/epp:qDate", nsmgrx).InnerText, System.Globalization.CultureInfo.InvariantCulture)
-				nsmgrx = Nothing
+				dataq = DateTimeOffset.Parse(xmlDoc.SelectSingleNode("//epp:response/epp:msgQ/epp:qDate", nsmgr).InnerText, System.Globalization.CultureInfo.InvariantCulture)
+				nsmgr = Nothing
 				xmlDoc = Nothing
 				cmd.ActiveConnection = connection
 				cmd.CommandText = "SELECT * FROM T_messaggi where id=?;"
@@ -386,8 +386,8 @@ Partial Public Class Frm_principale
 		CmdMesMessaggi.Font = New Font(CmdMesMessaggi.Font.OriginalFontName, CmdMesMessaggi.Font.Size, FontStyle.Regular)
 		' Opening the list clears the unread counter and the bold label.
 		pollreq_ind = 0
-		For Each formae In Application.OpenForms.OfType(Of Frm_messaggi).ToList()
-			formae.Close()
+		For Each f In Application.OpenForms.OfType(Of Frm_messaggi).ToList()
+			f.Close()
 		Next
 		Dim messaggi As New Frm_messaggi
 		messaggi.Show()

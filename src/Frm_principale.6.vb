@@ -10,8 +10,8 @@ Partial Public Class Frm_principale
 
 #Region "Nuovo dominio"
     Private Sub CmdStrNuovodominio_Click(sender As Object, e As EventArgs) Handles CmdStrNuovodominio.Click
-        For Each Winfo As Frm_nuovodominio In Application.OpenForms.OfType(Of Frm_nuovodominio).ToList()
-            Winfo.Close()
+        For Each f As Frm_nuovodominio In Application.OpenForms.OfType(Of Frm_nuovodominio).ToList()
+            f.Close()
         Next
 
         Dim NuovoDominio As New Frm_nuovodominio

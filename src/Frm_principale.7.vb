@@ -79,7 +79,7 @@ Partial Public Class Frm_principale
 
 		Try
 			Dim cn As New ADODB.Connection
-			cn.ConnectionString = str_ConnectionString
+			cn.ConnectionString = Str_ConnectionString
 			cn.Open()
 			Dim sql As String = 	"SELECT * FROM T_setting;"
 			Dim rs As New ADODB.Recordset
